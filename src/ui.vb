@@ -337,7 +337,7 @@ Public Class UI
                 Dim new_file_path As String = parent_directory & new_file_name
                 MagickNET.SetTempDirectory(My.Computer.FileSystem.SpecialDirectories.Temp)
                 Using image As New MagickImage(image_path)
-                    Dim base_geometry = New MagickGeometry(image_width, image_height)
+                    Dim base_geometry = New MagickGeometry(CUInt(image_width), CUInt(image_height))
                     If boxAspectRatio.Checked = True Or boxExtent.Checked = True Then
                         base_geometry.IgnoreAspectRatio = False
                     Else
