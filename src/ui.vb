@@ -323,8 +323,8 @@ Public Class UI
                 Else
                     parent_directory = IO.Path.GetDirectoryName(image_path)
                 End If
-                If parent_directory.EndsWith("\") = False Then
-                    parent_directory = parent_directory & "\"
+                If parent_directory.EndsWith(Path.DirectorySeparatorChar) = False Then
+                    parent_directory = parent_directory & Path.DirectorySeparatorChar
                 End If
                 Dim new_file_name As String = "image.png"
                 If rdoRename.Checked = True Then
@@ -429,6 +429,7 @@ Public Class UI
         Catch ex As Exception
             write_error(ex)
         End Try
+        Return Task.CompletedTask
     End Function
     Private Function get_output_format() As String
         If switchFormat.Value = True Then
