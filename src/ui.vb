@@ -92,8 +92,8 @@ Public Class UI
             End If
             Try
                 ' Load all available languages into selection list
-                If Directory.Exists(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location) & "\localizations") Then
-                    For Each D In My.Computer.FileSystem.GetFiles(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location) & "\localizations")
+                If Directory.Exists(ApplicationDirectory & "\localizations") Then
+                    For Each D In My.Computer.FileSystem.GetFiles(ApplicationDirectory & "\localizations")
                         If Path.GetExtension(D) = ".locale" Then
                             Dim locale_name As String = Path.GetFileNameWithoutExtension(D)
                             If locale_name.StartsWith("lang.") Then
@@ -246,10 +246,10 @@ Public Class UI
                 sWriter.WriteLine("SubscriberEmail:" & txtEmailAddress.Text)
             End If
             sWriter.Close()
-            If File.Exists(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location) & "\localizations\output_strings.true") And language <> "English" Then
+            If File.Exists(ApplicationDirectory & "\localizations\output_strings.true") And language <> "English" Then
                 For Each error_string In untranslated_strings
                     Try
-                        Dim localization_error_log As IO.StreamWriter = File.AppendText(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location) & "\localizations\locale-errors." & language.ToUpper & ".log")
+                        Dim localization_error_log As IO.StreamWriter = File.AppendText(ApplicationDirectory & "\localizations\locale-errors." & language.ToUpper & ".log")
                         localization_error_log.WriteLine(error_string)
                         localization_error_log.Close()
                     Catch ex As Exception

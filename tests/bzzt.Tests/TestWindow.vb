@@ -10,11 +10,12 @@ Module TestWindow
         Return Path.Combine(test_home, "CalleMex", "Bzzt", "bzzt_settings.conf")
     End Function
 
+    ' Nothing for settings keeps the settings file that the last window saved.
     Friend Function open_window(ParamArray settings As String()) As bzzt.UI
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", test_home)
-        Environment.SetEnvironmentVariable("HOME", test_home)
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.Combine(test_home, "Desktop"))
         Directory.CreateDirectory(Path.GetDirectoryName(settings_path()))
-        File.WriteAllLines(settings_path(), settings.Concat({"CheckForUpdate:False"}))
+        If settings IsNot Nothing Then File.WriteAllLines(settings_path(), settings.Concat({"CheckForUpdate:False"}))
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim window As New bzzt.UI
         window.ApplicationDirectory = Path.GetDirectoryName(GetType(TestWindow).Assembly.Location)
