@@ -452,20 +452,20 @@ Public Class UI
                 If File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\setup-bzzt.exe") Then
                     Process.Start(My.Computer.FileSystem.SpecialDirectories.Temp & "\setup-bzzt.exe")
                 Else
-                    Process.Start("https://www.vendor.example/club/download-hub/")
+                    open_in_browser("https://www.vendor.example/club/download-hub/")
                     Me.Close()
                 End If
             End If
         Else
             If MessageBox.Show(get_string("A new version of Bzzt! Image Editor is available! Visit download page?"), get_string("New update available"), MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                Process.Start("https://www.vendor.example/software/bzzt-image-editor/")
+                open_in_browser("https://www.vendor.example/software/bzzt-image-editor/")
             End If
         End If
     End Sub
     Sub download_latest_pro_version()
         Try
             Dim webclient_license As New System.Net.WebClient
-            Dim license_info As StreamReader = New StreamReader(webclient_license.OpenRead("https://www.vendor.example/license.php?email=" & Uri.EscapeDataString(subscription_email_address)))
+            Dim license_info As StreamReader = New StreamReader(webclient_license.OpenRead(ConfigurationManager.AppSettings("license_server") & "/license.php?email=" & Uri.EscapeDataString(subscription_email_address)))
             Dim license_status As String = license_info.ReadToEnd()
             If license_status = "active" Then
                 Dim webclient As New System.Net.WebClient()
@@ -485,7 +485,7 @@ Public Class UI
     Sub check_for_update()
         Try
             Dim v_request, v_temp, v_cmp, v_update_available As String
-            v_request = "https://content.updates.example/updates/bzzt/bzztversion.tag"
+            v_request = ConfigurationManager.AppSettings("update_server") & "/updates/bzzt/bzztversion.tag"
             v_temp = My.Computer.FileSystem.SpecialDirectories.Temp & "\bzztversion.tag"
             Dim v_reader As Stream = WebRequest.Create(v_request).GetResponse().GetResponseStream()
             Dim v_writer As New BinaryWriter(New FileStream(v_temp, FileMode.OpenOrCreate))
@@ -625,7 +625,7 @@ Public Class UI
         Else
             btnCheckEmail.Enabled = False
             Dim webclient_license As New System.Net.WebClient
-            Dim license_info As StreamReader = New StreamReader(webclient_license.OpenRead("https://www.vendor.example/license.php?email=" & Uri.EscapeDataString(txtEmailAddress.Text)))
+            Dim license_info As StreamReader = New StreamReader(webclient_license.OpenRead(ConfigurationManager.AppSettings("license_server") & "/license.php?email=" & Uri.EscapeDataString(txtEmailAddress.Text)))
             Dim license_status As String = license_info.ReadToEnd()
             If license_status = "active" Then
                 lblConfirm.ForeColor = Color.Green

@@ -17,6 +17,10 @@ Module TestWindow
         Directory.CreateDirectory(Path.GetDirectoryName(settings_path()))
         If settings IsNot Nothing Then File.WriteAllLines(settings_path(), settings.Concat({"CheckForUpdate:False"}))
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        ' The program reads the test's own bzzt.Tests.dll.config: Mono's ConfigurationManager has read the test host's.
+        CType(GetType(AppDomain).GetProperty("SetupInformationNoCopy", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(AppDomain.CurrentDomain), AppDomainSetup).ConfigurationFile = GetType(TestWindow).Assembly.Location & ".config"
+        Dim config_system = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        config_system.GetType().GetField("cfg", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(config_system, Nothing)
         Dim window As New bzzt.UI
         window.ApplicationDirectory = Path.GetDirectoryName(GetType(TestWindow).Assembly.Location)
         window.Show()
