@@ -57,6 +57,9 @@ Public Class ProcessingTests
             window.boxEnableWatermark.Checked = True
             Assert.True(window.btnOpenWatermark.Enabled)
             Assert.True(window.pnlWatermarkLocation.Enabled)
+            window.sliderOpacity.Value = 40
+            raise(window.sliderOpacity, "OnScroll", EventArgs.Empty)
+            Assert.Equal("40%", window.lblOpacityValue.Text)
             window.txtWatermarkPath.Text = make_image(Path.Combine(folder, "mark.png"), 20, 20, Color.Red, Color.Red)
             window.boxCenter.Checked = True
             call_private(window, "process_image", make_image(Path.Combine(folder, "white.jpg"), 100, 100, Color.White, Color.White), "0")
