@@ -319,6 +319,7 @@ Public Class UI
                         parent_directory = txtOutputPath.Text
                     Else
                         MessageBox.Show(get_string("The path") & " '" & txtOutputPath.Text & "' " & get_string("does not exist."))
+                        Return Task.CompletedTask
                     End If
                 Else
                     parent_directory = IO.Path.GetDirectoryName(image_path)
@@ -443,6 +444,9 @@ Public Class UI
     Sub UI_Thread_Show_Notification(data As Boolean)
         If pro_version = True Then
             If MessageBox.Show(get_string("A new version of Bzzt! Image Editor is available! Would you like to download and install it?"), get_string("New update available"), MessageBoxButtons.YesNo) = DialogResult.Yes Then
+                If File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\setup-bzzt.exe") Then
+                    File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "\setup-bzzt.exe")
+                End If
                 Dim download_from_store As New Thread(AddressOf download_latest_pro_version)
                 download_from_store.Start()
                 While download_from_store.IsAlive AndAlso Not File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\setup-bzzt.exe")
@@ -488,7 +492,7 @@ Public Class UI
             v_request = ConfigurationManager.AppSettings("update_server") & "/updates/bzzt/bzztversion.tag"
             v_temp = My.Computer.FileSystem.SpecialDirectories.Temp & "\bzztversion.tag"
             Dim v_reader As Stream = WebRequest.Create(v_request).GetResponse().GetResponseStream()
-            Dim v_writer As New BinaryWriter(New FileStream(v_temp, FileMode.OpenOrCreate))
+            Dim v_writer As New BinaryWriter(New FileStream(v_temp, FileMode.Create))
             Dim v_buffer() As Byte
             ReDim v_buffer(0 To 4096)
             Dim v_size As Integer
@@ -500,8 +504,7 @@ Public Class UI
             v_reader.Close()
             v_writer.Close()
             If File.Exists(v_temp) Then
-                Dim file_reader As System.IO.StreamReader
-                file_reader = New System.IO.StreamReader(v_temp)
+                Using file_reader As New System.IO.StreamReader(v_temp)
                 While file_reader.Peek > -1
                     Dim current_line_text As String = file_reader.ReadLine.ToString()
                     v_update_available = current_line_text
@@ -514,7 +517,7 @@ Public Class UI
                         End If
                     End If
                 End While
-
+                End Using
             End If
         Catch ex As Exception
 
@@ -609,7 +612,6 @@ Public Class UI
                 sWriter.WriteLine("Exception encountered in module [" & module_name & "]" & Environment.NewLine & "Message: " & error_message & Environment.NewLine & error_stack & Environment.NewLine)
                 sWriter.Close()
             Catch ex As Exception
-                write_error(ex)
             End Try
         End If
     End Sub
@@ -658,7 +660,7 @@ Public Class UI
     Shared Function FilenameIsOK(ByVal fileName As String) As Boolean
         Try
 
-            Return (Not Path.GetFileName(fileName).Intersect(Path.GetInvalidFileNameChars()).Any AndAlso Not Path.GetDirectoryName(fileName).Intersect(Path.GetInvalidPathChars()).Any)
+            Return (Not fileName.Intersect(Path.GetInvalidFileNameChars()).Any AndAlso Not Path.GetDirectoryName(fileName).Intersect(Path.GetInvalidPathChars()).Any)
 
         Catch
             Return False

@@ -150,7 +150,7 @@ Public Class ProcessingTests
             Directory.Delete(custom, True)
             Dim messages = answer_message_boxes(DialogResult.OK, Sub() call_private(window, "process_image", source, "0"))
             Assert.Equal({"The path '" & custom & "' does not exist."}, messages)
-            File.Delete(Path.Combine(Path.GetPathRoot(custom), "pic.jpg"))
+            Assert.False(File.Exists(Path.Combine(Path.GetPathRoot(custom), "pic.jpg")))
         End Using
     End Sub
 End Class

@@ -18,9 +18,6 @@ Public Class ServerTests
 
     Private Sub serve_version(version As String)
         File.WriteAllText(Path.Combine(server_folder, "updates", "bzzt", "bzztversion.tag"), version & vbLf)
-        ' The last update check left the downloaded tag file open for reading until it is collected.
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
     End Sub
 
     <Fact>

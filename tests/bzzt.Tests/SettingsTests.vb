@@ -162,6 +162,9 @@ Public Class SettingsTests
             Dim log = File.ReadAllText(Directory.GetFiles(desktop, "debug-errors-*.log").Single())
             Assert.Contains("Exception encountered in module [bzzt]", log)
             Assert.Contains("at bzzt.UI.process_image", log)
+            ' A log that can't be written is given up.
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.Combine(test_home, "missing"))
+            call_private(window, "process_image", broken, "0")
         End Using
     End Sub
 End Class
