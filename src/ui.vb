@@ -13,7 +13,7 @@ Public Class UI
     Friend ApplicationDirectory As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location)
     Friend debug_mode As Boolean
     Friend subscription_email_address As String = ""
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub UI_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Height = 310
         Try
             ' Load settings
@@ -142,7 +142,7 @@ Public Class UI
         End If
     End Sub
 
-    Private Sub cboBrowseOutput_CheckedChanged(sender As Object, e As EventArgs) Handles rdoBrowseOutput.CheckedChanged
+    Private Sub rdoBrowseOutput_CheckedChanged(sender As Object, e As EventArgs) Handles rdoBrowseOutput.CheckedChanged
         If rdoBrowseOutput.Checked = True Then
             btnBrowseOutputFolder.Enabled = True
         Else
@@ -150,7 +150,7 @@ Public Class UI
         End If
     End Sub
 
-    Private Sub SwitchControl_ValueChanged(sender As Object, e As EventArgs) Handles switchFormat.ValueChanged
+    Private Sub switchFormat_ValueChanged(sender As Object, e As EventArgs) Handles switchFormat.ValueChanged
         If get_output_format() = "png" Then
             jpegCompression.Value = 100
             txtCompressionWithPercentage.Text = jpegCompression.Value & "%"
@@ -170,11 +170,11 @@ Public Class UI
         pnlDragDrop.BackgroundImage = My.Resources.dragdropUI
     End Sub
 
-    Private Sub Form1_MouseEnter(sender As Object, e As EventArgs) Handles MyBase.MouseEnter
+    Private Sub UI_MouseEnter(sender As Object, e As EventArgs) Handles MyBase.MouseEnter
         pnlDragDrop.BackgroundImage = My.Resources.dragdropUI
     End Sub
 
-    Private Sub Form1_LostFocus(sender As Object, e As EventArgs) Handles MyBase.LostFocus
+    Private Sub UI_LostFocus(sender As Object, e As EventArgs) Handles MyBase.LostFocus
         pnlDragDrop.BackgroundImage = My.Resources.dragdropUI
     End Sub
     Private Sub UI_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
@@ -304,7 +304,7 @@ Public Class UI
         End Try
     End Sub
 
-    Private Sub Panel1_DragEnter(sender As Object, e As DragEventArgs) Handles pnlDragDrop.DragEnter
+    Private Sub pnlDragDrop_DragEnter(sender As Object, e As DragEventArgs) Handles pnlDragDrop.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy ' Mode
         End If
@@ -579,7 +579,7 @@ Public Class UI
         End If
     End Sub
 
-    Private Sub boxTemp_CheckedChanged(sender As Object, e As EventArgs) Handles boxTopmost.CheckedChanged
+    Private Sub boxTopmost_CheckedChanged(sender As Object, e As EventArgs) Handles boxTopmost.CheckedChanged
         If boxTopmost.Checked = True Then
             Me.TopMost = True
         Else
