@@ -22,7 +22,7 @@ Public Class UI
                 Dim file_reader As New System.IO.StreamReader(settings_path)
 
                 While file_reader.Peek > -1
-                    Dim current_line_text As String = file_reader.ReadLine.ToString()
+                    Dim current_line_text As String = file_reader.ReadLine()
                     If current_line_text.StartsWith("Language:") Then
                         language = current_line_text.Replace("Language:", "")
                     End If
@@ -265,7 +265,7 @@ Public Class UI
     Private Sub btnBrowseOutputFolder_Click(sender As Object, e As EventArgs) Handles btnBrowseOutputFolder.Click
         Dim folder_browse As New FolderBrowserDialog
         If folder_browse.ShowDialog = Windows.Forms.DialogResult.OK Then
-            txtOutputPath.Text = folder_browse.SelectedPath.ToString
+            txtOutputPath.Text = folder_browse.SelectedPath
         End If
     End Sub
     Dim image_width As Integer = 1024
@@ -488,7 +488,7 @@ Public Class UI
     End Sub
     Sub check_for_update()
         Try
-            Dim v_request, v_temp, v_cmp, v_update_available As String
+            Dim v_request, v_temp, v_update_available As String
             v_request = ConfigurationManager.AppSettings("update_server") & "/updates/bzzt/bzztversion.tag"
             v_temp = My.Computer.FileSystem.SpecialDirectories.Temp & "\bzztversion.tag"
             Dim v_reader As Stream = WebRequest.Create(v_request).GetResponse().GetResponseStream()
@@ -506,13 +506,11 @@ Public Class UI
             If File.Exists(v_temp) Then
                 Using file_reader As New System.IO.StreamReader(v_temp)
                 While file_reader.Peek > -1
-                    Dim current_line_text As String = file_reader.ReadLine.ToString()
-                    v_update_available = current_line_text
-                    v_cmp = version_number
-                    If v_update_available.Length <> v_cmp.Length Then
+                    v_update_available = file_reader.ReadLine()
+                    If v_update_available.Length <> version_number.Length Then
                         Exit Sub
                     Else
-                        If CInt(v_update_available) > CInt(v_cmp) Then
+                        If CInt(v_update_available) > CInt(version_number) Then
                             show_threaded_dialog()
                         End If
                     End If
